@@ -280,6 +280,7 @@ Partial Public Class Form1
             If _CurRct.Width <> 0 AndAlso _CurRct.Height <> 0 Then
                 _PB.OzSelectedRectangle = _CurRct
             End If
+            _RctChg()
         Catch ex As Exception
             _LogOut(ex)
         End Try
