@@ -78,7 +78,8 @@ Partial Public Class Form1
                     G.DrawImage(Src, New Rectangle(0, 0, _OutW, _OutH), Rct, GraphicsUnit.Pixel)
                 End Using
                 If _RB_CB.Checked = True Then
-                    Clipboard.SetImage(Bmp)
+                    ' Mono keeps the very picture until another program asks for it: hand it a copy that is not disposed.
+                    Clipboard.SetImage(New Bitmap(Bmp))
                     Exit Sub
                 End If
                 ' Saved through a stream, so that Mono maps the "\" of the proposed name.

@@ -57,7 +57,12 @@ Namespace OzDirTV
         Private Sub _LoadNode(ByVal Nod As TreeNode)
             If Nod.Nodes.Count <> 1 OrElse Nod.Nodes(0).Tag IsNot Nothing Then Exit Sub
             Nod.Nodes.Clear()
-            Dim Dirs As String() = Directory.GetDirectories(CStr(Nod.Tag))
+            Dim Dirs As String() = {}
+            Try
+                Dirs = Directory.GetDirectories(CStr(Nod.Tag))
+            Catch ex As Exception
+                ' A folder that can't be read shows no subfolders.
+            End Try
             Array.Sort(Dirs, StringComparer.Ordinal)
             For Each Dir As String In Dirs
                 _AddNode(Nod.Nodes, Path.GetFileName(Dir), Dir)

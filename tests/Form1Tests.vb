@@ -43,6 +43,20 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
+    Sub Browse_FolderThatCantBeRead_ShowsNoSubfolders()
+        Dim Dir As String = NewDir()
+        Directory.CreateDirectory(Path.Combine(Dir, "s"))
+        Using F As Form1 = OpenForm()
+            ChooseFolder(F, Dir)
+            F._DirTV.SelectedNode.Expand()
+            Dim Nod As TreeNode = F._DirTV.SelectedNode.Nodes(0)
+            Directory.Delete(Path.Combine(Dir, "s"))
+            Nod.Expand()
+            Assert.Equal(0, Nod.Nodes.Count)
+        End Using
+    End Sub
+
+    <Fact>
     Sub List_PicturesInNameOrder_ChoiceOpensAndIndexCarriesToNextFolder()
         Dim Dir As String = NewDir()
         MakePicture(Dir, "c.PNG", 40, 30)
@@ -168,6 +182,29 @@ Public Class Form1Tests
                 End Using
             Next
             Assert.Equal("", F._StsMsg.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Sub Write_ToClipboard_AnotherProgramGetsTheTrimmedPicture()
+        Using F As Form1 = OpenForm()
+            OpenPicture(F, NewDir())
+            F._PB.OzSelectedRectangle = New Rectangle(150, 100, 100, 100)
+            F._RB_CB.PerformClick()
+            F._Wrt()
+            Dim Lim As Date = Now.AddSeconds(0.5)
+            Do Until Now > Lim
+                Application.DoEvents()
+            Loop
+            Dim Xc As Process = Process.Start(New ProcessStartInfo("xclip", "-selection clipboard -t BITMAP -o") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+            Dim Ms As New MemoryStream
+            Dim Cp As Threading.Tasks.Task = Xc.StandardOutput.BaseStream.CopyToAsync(Ms)
+            WaitFor(Function() Xc.HasExited AndAlso Cp.IsCompleted)
+            Ms.Position = 0
+            Using Img As Bitmap = CType(New Runtime.Serialization.Formatters.Binary.BinaryFormatter().Deserialize(Ms), Bitmap)
+                Assert.Equal(New Size(100, 100), Img.Size)
+                Assert.Equal({Color.Red.ToArgb, Color.Lime.ToArgb, Color.Blue.ToArgb, Color.Yellow.ToArgb}, {Img.GetPixel(25, 25).ToArgb, Img.GetPixel(75, 25).ToArgb, Img.GetPixel(25, 75).ToArgb, Img.GetPixel(75, 75).ToArgb})
+            End Using
         End Using
     End Sub
 
