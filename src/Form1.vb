@@ -606,7 +606,11 @@ Partial Public Class Form1
     '-------------------------------------------------------------------------------
     Private Sub _MI_CB_Click(sender As Object, e As EventArgs) Handles _MI_CB_Out.Click
         Try
-            _ReadFile = "*"
+            ' The trimmed part goes out as CB output; the chosen output type comes back afterwards.
+            Dim Typ As RadioButton = _GB_OutType.Controls.OfType(Of RadioButton).First(Function(R) R.Checked)
+            _RB_CB.Checked = True
+            _Wrt()
+            Typ.Checked = True
         Catch ex As Exception
             _LogOut(ex)
         End Try

@@ -185,26 +185,39 @@ Public Class Form1Tests
         End Using
     End Sub
 
+    ' What another program gets from the clipboard: a W x W part centred where the quarters meet.
+    Shared Sub CheckClipboard(ByVal W As Integer)
+        Dim Lim As Date = Now.AddSeconds(0.5)
+        Do Until Now > Lim
+            Application.DoEvents()
+        Loop
+        Dim Xc As Process = Process.Start(New ProcessStartInfo("xclip", "-selection clipboard -t BITMAP -o") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Dim Ms As New MemoryStream
+        Dim Cp As Threading.Tasks.Task = Xc.StandardOutput.BaseStream.CopyToAsync(Ms)
+        WaitFor(Function() Xc.HasExited AndAlso Cp.IsCompleted)
+        Ms.Position = 0
+        Using Img As Bitmap = CType(New Runtime.Serialization.Formatters.Binary.BinaryFormatter().Deserialize(Ms), Bitmap)
+            Assert.Equal(New Size(W, W), Img.Size)
+            Assert.Equal({Color.Red.ToArgb, Color.Lime.ToArgb, Color.Blue.ToArgb, Color.Yellow.ToArgb}, {Img.GetPixel(W \ 4, W \ 4).ToArgb, Img.GetPixel(W * 3 \ 4, W \ 4).ToArgb, Img.GetPixel(W \ 4, W * 3 \ 4).ToArgb, Img.GetPixel(W * 3 \ 4, W * 3 \ 4).ToArgb})
+        End Using
+    End Sub
+
     <Fact>
     Sub Write_ToClipboard_AnotherProgramGetsTheTrimmedPicture()
         Using F As Form1 = OpenForm()
-            OpenPicture(F, NewDir())
+            Dim Pic As String = OpenPicture(F, NewDir())
             F._PB.OzSelectedRectangle = New Rectangle(150, 100, 100, 100)
             F._RB_CB.PerformClick()
             F._Wrt()
-            Dim Lim As Date = Now.AddSeconds(0.5)
-            Do Until Now > Lim
-                Application.DoEvents()
-            Loop
-            Dim Xc As Process = Process.Start(New ProcessStartInfo("xclip", "-selection clipboard -t BITMAP -o") With {.UseShellExecute = False, .RedirectStandardOutput = True})
-            Dim Ms As New MemoryStream
-            Dim Cp As Threading.Tasks.Task = Xc.StandardOutput.BaseStream.CopyToAsync(Ms)
-            WaitFor(Function() Xc.HasExited AndAlso Cp.IsCompleted)
-            Ms.Position = 0
-            Using Img As Bitmap = CType(New Runtime.Serialization.Formatters.Binary.BinaryFormatter().Deserialize(Ms), Bitmap)
-                Assert.Equal(New Size(100, 100), Img.Size)
-                Assert.Equal({Color.Red.ToArgb, Color.Lime.ToArgb, Color.Blue.ToArgb, Color.Yellow.ToArgb}, {Img.GetPixel(25, 25).ToArgb, Img.GetPixel(75, 25).ToArgb, Img.GetPixel(25, 75).ToArgb, Img.GetPixel(75, 75).ToArgb})
-            End Using
+            CheckClipboard(100)
+
+            ' The output menu's clipboard item copies too, and keeps the chosen type and picture.
+            F._RB_Jpeg.PerformClick()
+            F._PB.OzSelectedRectangle = New Rectangle(100, 50, 200, 200)
+            F._MI_CB_Out.PerformClick()
+            CheckClipboard(200)
+            Assert.True(F._RB_Jpeg.Checked AndAlso Not F._RB_CB.Checked)
+            Assert.Equal(Pic, GetType(Form1).GetField("_ReadFile", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(F))
         End Using
     End Sub
 
