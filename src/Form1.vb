@@ -407,7 +407,7 @@ Partial Public Class Form1
     '-------------------------------------------------------------------------------
     '　サイズ変更クリック 640*480
     '-------------------------------------------------------------------------------
-    Private Sub _MI_640_Serl_Click(sender As Object, e As EventArgs) Handles _MI_640_Sel.Click
+    Private Sub _MI_640_Sel_Click(sender As Object, e As EventArgs) Handles _MI_640_Sel.Click
         Try
             ' Width and height are set one after the other, so ValueChanged runs twice and the
             ' first pass sees the new width with the old height.
