@@ -272,7 +272,7 @@ Partial Class Form1
         '_CMS_Out
         '
         Me._CMS_Out.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me._MI_640_Out, Me._MI_800_Out, Me._MI_1024_Out, Me._MI_1280_Out, Me._Sep3, Me._MI_480_Out, Me._MI_600_Out, Me._MI_768_Out, Me._MI_960_Out, Me._Sep4, Me._MI_CB_Out})
-        Me._CMS_Out.Name = "ContextMenuStrip2"
+        Me._CMS_Out.Name = "_CMS_Out"
         Me._CMS_Out.Size = New System.Drawing.Size(127, 214)
         '
         '_MI_640_Out
@@ -342,7 +342,7 @@ Partial Class Form1
         '_CMS_Sel
         '
         Me._CMS_Sel.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me._MI_640_Sel, Me._MI_800_Sel, Me._MI_1024_Sel, Me._MI_1280_Sel, Me._Sep1, Me._MI_480_Sel, Me._MI_600_Sel, Me._MI_768_Sel, Me._MI_960_Sel})
-        Me._CMS_Sel.Name = "ContextMenuStrip2"
+        Me._CMS_Sel.Name = "_CMS_Sel"
         Me._CMS_Sel.Size = New System.Drawing.Size(125, 186)
         '
         '_MI_640_Sel
