@@ -222,8 +222,8 @@ Partial Public Class Form1
             If _NoWk = True Then Exit Sub
 
             ' Only the first element is used; the list has MultiSelect set to False.
-            _ReadFile = CType(e.SelectedFile, String())(0)      '選択ファイルを表示
-            _SelIdx = CType(e.SelectedIndex, Integer())(0)      '選択インデックス保持
+            _ReadFile = e.SelectedFile(0)      '選択ファイルを表示
+            _SelIdx = e.SelectedIndex(0)      '選択インデックス保持
             _PB.OzImageFile = _ReadFile
 
         Catch ex As Exception
